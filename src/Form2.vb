@@ -1,0 +1,26 @@
+Imports System.Net
+
+Public Class Form2
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+
+        Me.Hide()
+        PS3DNS.Show()
+
+    End Sub
+
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim userip As System.Net.IPHostEntry = System.Net.Dns.GetHostByName(Net.Dns.GetHostName)
+        Dim strn As String
+        ' Takes the first host address only; with several adapters it may be the wrong one, hence
+        ' the editable box.
+        Dim strn2 As String = userip.AddressList.GetValue(0).ToString
+        Dim ippart As Array
+        ippart = strn2.Split(".".ToCharArray)
+        ' Needs at least four dot-separated parts; any beyond the fourth are dropped.
+        strn = ippart(0) & "." & ippart(1) & "." & ippart(2) & "." & ippart(3)
+        TextBox1.Text = strn
+
+    End Sub
+End Class
