@@ -11,16 +11,14 @@ Public Class Form2
     End Sub
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim userip As System.Net.IPHostEntry = System.Net.Dns.GetHostByName(Net.Dns.GetHostName)
-        Dim strn As String
+        Dim userhost As System.Net.IPHostEntry = System.Net.Dns.GetHostByName(Net.Dns.GetHostName)
         ' Takes the first host address only; with several adapters it may be the wrong one, hence
         ' the editable box.
-        Dim strn2 As String = userip.AddressList.GetValue(0).ToString
+        Dim firstip As String = userhost.AddressList.GetValue(0).ToString
         Dim ippart As Array
-        ippart = strn2.Split(".".ToCharArray)
+        ippart = firstip.Split(".".ToCharArray)
         ' Needs at least four dot-separated parts; any beyond the fourth are dropped.
-        strn = ippart(0) & "." & ippart(1) & "." & ippart(2) & "." & ippart(3)
-        TextBox1.Text = strn
+        TextBox1.Text = ippart(0) & "." & ippart(1) & "." & ippart(2) & "." & ippart(3)
 
     End Sub
 End Class
